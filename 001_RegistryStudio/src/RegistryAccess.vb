@@ -54,7 +54,7 @@ Public Class RegistryAccess
             Case RegValueType.REG_SZ, RegValueType.REG_BINARY 'For strings
                 ' The byte count is used as a character count, so the buffer holds the text with
                 ' room to spare.
-                strBufer = StrDup(lDataBufferSize, Chr(0))
+                strBufer = StrDup(CInt(lDataBufferSize), Chr(0))
                 lResult = RegQueryValueEx(lhKey, szValueName, 0&, lValueType, strBufer, lDataBufferSize)
                 If lResult = 0 Then
                     ' Cut at the first null to drop the terminator and unused buffer space; text

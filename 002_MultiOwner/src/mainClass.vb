@@ -4,7 +4,7 @@ Imports System.IO
 Imports System.Windows.Forms
 Public Class mainClass
 
-    Public AppPath As String = IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase)
+    Public AppPath As String = IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location)
     Public Shared Sub Main()
         ' The Databases folder is created only when the store root is present.
         If Not IO.Directory.Exists("\iPAQ File Store\Databases") Then
