@@ -89,10 +89,11 @@ Public Class OwnerTests
         Using form As New frmMain()
             form.ConvertRegis(New String("n"c, 40), "Co", "Addr", "Tel", "mail")
         End Using
-        ' Mono hands the record to Coredll only up to its first null: the name cut to 36 characters
-        ' and the company right after it; the stand-in keeps the rest of its length as nulls.
+        ' Each field at its offset (0, 36, 72, 258, 283), null-padded or cut to its width, and the
+        ' terminator that SaveSetting adds.
         Dim record As String = Text.Encoding.UTF8.GetString(File.ReadAllBytes(Path.Combine(store, "HKEY_CURRENT_USER", "ControlPanel", "Owner", "Owner")))
-        Assert.Equal("3" & vbLf & New String("n"c, 36) & "Co" & New String(Chr(0), 282), record)
+        Dim fields As String = New String("n"c, 36) & "Co".PadRight(36, Chr(0)) & "Addr".PadRight(186, Chr(0)) & "Tel".PadRight(25, Chr(0)) & "mail".PadRight(36, Chr(0))
+        Assert.Equal("3" & vbLf & fields & Chr(0), record)
         Assert.Equal(New String("n"c, 36) & "Co", RegistryAccess.GetSetting(RegistryAccess.HKEYConstants.HKEY_CURRENT_USER, "ControlPanel\Owner", "Owner"))
     End Sub
 End Class

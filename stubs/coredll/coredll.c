@@ -3,13 +3,14 @@
  * functions that RegistryAccess.vb calls. The device's registry is kept on disk instead, in the
  * folder named by POCKETPC_REGISTRY (default: $HOME/.pocketpc-registry): a sub-folder for each
  * root (HKEY_CURRENT_USER, HKEY_LOCAL_MACHINE) and key below it, a file for each value with its
- * type in decimal on the first line and its data after it. Mono hands each String as
- * NUL-terminated UTF-8 that stops at the String's first null, so REG_SZ and REG_BINARY data are
- * kept as that UTF-8 text, padded with nulls to the length given, while the sizes given and
- * answered are the device's UTF-16 byte counts; other types keep their bytes as they are.
+ * type in decimal on the first line and its data after it. REG_SZ and REG_BINARY data arrive as
+ * the device's UTF-16 text, size bytes with their embedded nulls, and are kept as UTF-8 text, nulls
+ * included; the sizes answered are the device's UTF-16 byte counts. Mono hands the other Strings
+ * (names, and the buffer a query fills) as NUL-terminated UTF-8. Other types keep their bytes.
  * A new store holds HKEY_CURRENT_USER\ControlPanel\Owner, the key every Pocket PC has.
  */
 #include <dirent.h>
+#include <iconv.h>
 #include <limits.h>
 #include <stdio.h>
 #include <stdlib.h>
@@ -164,28 +165,26 @@ int RegDeleteKeyW(int hkey, const char *sub)
 
 int RegSetValueExW(int hkey, const char *name, int reserved, int type, const unsigned char *data, int size)
 {
-    char path[PATH_MAX];
-    size_t length = 0;
-    int units = 0;
+    char path[PATH_MAX], text[3 * 65536];
+    char *in = (char *)data, *out = text;
+    size_t in_left = (size_t)size, out_left = sizeof text;
+    iconv_t to_utf8;
     FILE *file;
 
     if (!key_path(hkey, name, path))
         return ERROR_INVALID_HANDLE;
-    if (type == REG_SZ || type == REG_BINARY) {
-        /* size is two bytes a character. Mono's buffer ends at the String's first null, so the
-         * characters after it are kept as the nulls that the buffer holds in their place. */
-        for (; units < size / 2 && data[length] != '\0'; units += char_units(data[length]), length += char_bytes(data[length]))
-            ;
-    } else {
-        length = (size_t)size;
-    }
     file = fopen(path, "wb");
     if (file == NULL)
         return ERROR_FILE_NOT_FOUND;
     fprintf(file, "%d\n", type);
-    fwrite(data, 1, length, file);
-    for (; units < size / 2; units++)
-        fputc('\0', file);
+    if (type == REG_SZ || type == REG_BINARY) {
+        to_utf8 = iconv_open("UTF-8", "UTF-16LE");
+        iconv(to_utf8, &in, &in_left, &out, &out_left);
+        iconv_close(to_utf8);
+        fwrite(text, 1, (size_t)(out - text), file);
+    } else {
+        fwrite(data, 1, (size_t)size, file);
+    }
     fclose(file);
     return ERROR_SUCCESS;
 }
