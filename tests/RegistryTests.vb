@@ -24,6 +24,8 @@ Public Class RegistryTests
         Assert.Equal("abc", GetSetting(HKEYConstants.HKEY_CURRENT_USER, "ControlPanel\Owner", "Text"))
         Assert.Equal("42", GetSetting(HKEYConstants.HKEY_CURRENT_USER, "ControlPanel\Owner", "Number"))
         Assert.Null(GetSetting(HKEYConstants.HKEY_CURRENT_USER, "ControlPanel\Owner", "Missing"))
+        SaveSetting(HKEYConstants.HKEY_CURRENT_USER, "New\Key", "Text", "made", RegValueType.REG_SZ)
+        Assert.Equal("made", GetSetting(HKEYConstants.HKEY_CURRENT_USER, "New\Key", "Text"))
     End Sub
 
     <Fact>

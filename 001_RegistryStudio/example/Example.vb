@@ -1,7 +1,7 @@
 Imports RegistryStudio
 
 ''' <summary>
-''' Writes a text and a number into the existing key named on the command line, reads both back,
+''' Writes a text and a number into the key named on the command line, reads both back,
 ''' then deletes the key and reads it again to show that it is gone.
 ''' </summary>
 Module Example

@@ -3,7 +3,7 @@ Public Class RegistryAccess
     ''' Handles are 32-bit Integers here, so the Long values passed in are narrowed.
     ''' </summary>
     Private Declare Function RegCloseKey Lib "Coredll" Alias "RegCloseKey" (ByVal hkey As Integer) As Integer
-    Private Declare Function RegCreateKeyEx Lib "Coredll" Alias "RegCreateKeyExW" (ByVal hkey As Integer, ByVal lpSubKey As String, ByVal Reserved As Integer, ByVal lpClass As String, ByVal dwOptions As Integer, ByVal samDesired As Integer, ByVal lpSecurityAttributes As Integer, ByRef phkResult As Integer, ByRef lpdwDisposition As Integer) As Integer
+    Private Declare Function RegCreateKeyEx Lib "Coredll" Alias "RegCreateKeyExW" (ByVal hkey As Integer, ByVal lpSubKey As String, ByVal Reserved As Integer, <MarshalAs(UnmanagedType.LPWStr)> ByVal lpClass As String, ByVal dwOptions As Integer, ByVal samDesired As Integer, ByVal lpSecurityAttributes As Integer, ByRef phkResult As Integer, ByRef lpdwDisposition As Integer) As Integer
     Private Declare Function RegDeleteKey Lib "Coredll" Alias "RegDeleteKeyW" (ByVal hkey As Integer, ByVal lpSubKey As String) As Integer
     Private Declare Function RegOpenKeyEx Lib "Coredll" Alias "RegOpenKeyExW" (ByVal hkey As Integer, ByVal lpSubKey As String, ByVal ulOptions As Integer, ByVal samDesired As Integer, ByRef phkResult As Integer) As Integer
     ''' <summary>
@@ -120,7 +120,8 @@ Public Class RegistryAccess
         Dim lResult As Long 'Result of the setting
         Dim lhKey As Long
 
-        'open key
+        'create the key if it does not exist yet, then open it
+        CreateNewKey(lSection, sKeyName)
         lResult = RegOpenKeyEx(lSection, sKeyName, 0, KEY_ALL_ACCESS, lhKey)
         'set value
         lResult = SetValueEx(lhKey, sValueName, lValueType, vValueSetting)

@@ -28,6 +28,8 @@
 #define REG_SZ 1
 #define REG_BINARY 3
 #define MAX_OPEN_KEYS 64
+#define REG_CREATED_NEW_KEY 1
+#define REG_OPENED_EXISTING_KEY 2
 
 static char *open_keys[MAX_OPEN_KEYS]; /* handle n is open_keys[n - 1], the key's folder */
 
@@ -120,6 +122,19 @@ int RegOpenKeyExW(int hkey, const char *sub, int options, int desired, int *resu
         }
     }
     return ERROR_NOT_ENOUGH_MEMORY;
+}
+
+/* Opens subkey sub, making it (and any key above it) first when it is missing. */
+int RegCreateKeyExW(int hkey, const char *sub, int reserved, const char *class_name, int options,
+                    int desired, int security, int *result, int *disposition)
+{
+    char path[PATH_MAX];
+
+    if (!key_path(hkey, sub, path))
+        return ERROR_INVALID_HANDLE;
+    *disposition = is_folder(path) ? REG_OPENED_EXISTING_KEY : REG_CREATED_NEW_KEY;
+    make_folders(path);
+    return RegOpenKeyExW(hkey, sub, options, desired, result);
 }
 
 int RegCloseKey(int hkey)
