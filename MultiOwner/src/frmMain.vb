@@ -31,26 +31,25 @@ Public Class frmMain
     Private Sub btSave0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btSave0.Click
         Dim clsMO As New mainClass
         clsMO.SetConfigXml("Default", txtName0.Text, txtCompany0.Text, txtAddress0.Text, txtTelephone0.Text, txtEmail0.Text)
-        ' 64 shows the information icon.
-        MsgBox("Owner Save", 64, "Multi Owner")
+        MsgBox("Owner Save", MsgBoxStyle.Information, "Multi Owner")
     End Sub
 
     Private Sub btSave1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btSave1.Click
         Dim clsMO As New mainClass
         clsMO.SetConfigXml("Owner1", txtName1.Text, txtCompany1.Text, txtAddress1.Text, txtTelephone1.Text, txtEmail1.Text)
-        MsgBox("Owner Save", 64, "Multi Owner")
+        MsgBox("Owner Save", MsgBoxStyle.Information, "Multi Owner")
     End Sub
 
     Private Sub btSave2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btSave2.Click
         Dim clsMO As New mainClass
         clsMO.SetConfigXml("Owner2", txtName2.Text, txtCompany2.Text, txtAddress2.Text, txtTelephone2.Text, txtEmail2.Text)
-        MsgBox("Owner Save", 64, "Multi Owner")
+        MsgBox("Owner Save", MsgBoxStyle.Information, "Multi Owner")
     End Sub
 
     Private Sub btSave3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btSave3.Click
         Dim clsMO As New mainClass
         clsMO.SetConfigXml("Owner3", txtName3.Text, txtCompany3.Text, txtAddress3.Text, txtTelephone3.Text, txtEmail3.Text)
-        MsgBox("Owner Save", 64, "Multi Owner")
+        MsgBox("Owner Save", MsgBoxStyle.Information, "Multi Owner")
     End Sub
 
     Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -88,7 +87,7 @@ Public Class frmMain
     Private Sub btSet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btSet.Click
         ' This button sends the Default tab's set. The other tabs use btSet1 to btSet3.
         ConvertRegis(txtName0.Text, txtCompany0.Text, txtAddress0.Text, txtTelephone0.Text, txtEmail0.Text)
-        MsgBox("Owner Changed", 64, "Multi Owner")
+        MsgBox("Owner Changed", MsgBoxStyle.Information, "Multi Owner")
     End Sub
 
     ''' <summary>
@@ -125,18 +124,18 @@ Public Class frmMain
 
     Private Sub btSet3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btSet3.Click
         ConvertRegis(txtName3.Text, txtCompany3.Text, txtAddress3.Text, txtTelephone3.Text, txtEmail3.Text)
-        MsgBox("Owner Changed", 64, "Multi Owner")
+        MsgBox("Owner Changed", MsgBoxStyle.Information, "Multi Owner")
     End Sub
 
     Private Sub btSet2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btSet2.Click
         ConvertRegis(txtName2.Text, txtCompany2.Text, txtAddress2.Text, txtTelephone2.Text, txtEmail2.Text)
-        MsgBox("Owner Changed", 64, "Multi Owner")
+        MsgBox("Owner Changed", MsgBoxStyle.Information, "Multi Owner")
     End Sub
 
     Private Sub btSet1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btSet1.Click
 
         ConvertRegis(txtName1.Text, txtCompany1.Text, txtAddress1.Text, txtTelephone1.Text, txtEmail1.Text)
-        MsgBox("Owner Changed", 64, "Multi Owner")
+        MsgBox("Owner Changed", MsgBoxStyle.Information, "Multi Owner")
 
     End Sub
 End Class
