@@ -61,12 +61,10 @@ Public Class mainClass
             Call objDataSet.WriteXml(xmlFile)
         End If
 
-        Dim objXmlOwner As Object
         For Each objRow As DataRow In objDataSet.Tables("MultiOwnerTB").Rows
-            objXmlOwner = objRow("Owner")
             ' Every matching row is copied without leaving the loop, so the last match wins. If no
             ' row matches, the ByRef arguments keep the values the caller passed in.
-            If objXmlOwner = Owner Then
+            If objRow("Owner") = Owner Then
                 Name = CStr(objRow("Name"))
                 Company = CStr(objRow("Company"))
                 Address = CStr(objRow("Address"))
@@ -94,8 +92,7 @@ Public Class mainClass
         ' GetConfigXml creates it on first use, so that call has to come first.
         Call objDataSet.ReadXml(xmlFile)
         For Each objRow In objDataSet.Tables("MultiOwnerTB").Rows
-            Dim strOwner As String = LCase(objRow("Owner").ToString)
-            If strOwner = LCase(Owner) Then
+            If LCase(objRow("Owner").ToString) = LCase(Owner) Then
                 objRow("Owner") = Owner
                 objRow("Name") = Name
                 objRow("Company") = Company

@@ -108,7 +108,7 @@ Public Class RegistryAccess
                 sValue = vValue + Chr(0)
                 ' Byte count for the UTF-16 text including the added terminator, so "abc" becomes
                 ' 4 characters and 8 bytes.
-                SetValueEx = RegSetValueEx(hkey, sValueName, 0&, lType, sValue.ToString, Len(sValue) * 2)
+                SetValueEx = RegSetValueEx(hkey, sValueName, 0&, lType, sValue, Len(sValue) * 2)
             Case RegValueType.REG_DWORD 'For Dword
                 ' Implicit conversion from text, which throws on non-numeric input.
                 lValue = vValue
